@@ -16,6 +16,9 @@ Public Class Form1
 
         Me.Text = My.Application.Info.Title
         RichTextBox2.Font = CustomFont.GetInstance(11, FontStyle.Regular)
+        ' Under Mono the first layout leaves ToolStrip1's last two buttons at overflow bounds, where
+        ' no click reaches them; a second layout puts them in the strip.
+        ToolStrip1.PerformLayout()
         gst.Add("ა")
         gst.Add("ბ")
         gst.Add("გ")
