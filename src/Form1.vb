@@ -256,8 +256,7 @@ Public Class Form1
 
     Private Sub ფონტისშეცვლაToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ფონტისშეცვლაToolStripMenuItem.Click
         On Error Resume Next
-        FontDialog1.ShowDialog()
-        RichTextBox2.Font = FontDialog1.Font
+        If FontDialog1.ShowDialog() = DialogResult.OK Then RichTextBox2.Font = FontDialog1.Font
 
     End Sub
 

@@ -36,6 +36,17 @@ Public Class Form1Tests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pane, New Object() {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ' Closes the next modal dialog from a timer tick, with its OK or its Cancel button.
+    Private Shared Sub AnswerDialog(ByVal ok As Boolean)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Modal)
+                               t.Stop()
+                               If ok Then d.AcceptButton.PerformClick() Else d.CancelButton.PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     ' As under Application.Run, the workers report back through the form thread's context.
     Private Shared Sub Convert(ByVal start As Action, ByVal target As RichTextBox, ByVal expected As String)
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
@@ -118,6 +129,18 @@ Public Class Form1Tests
         Assert.Equal(4, f.RichTextBox2.SelectionLength)
         f.გასუფთავებაToolStripMenuItem.PerformClick()
         Assert.Equal("", f.RichTextBox2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub FontDialogSetsTheBottomPaneFontOnOkOnly()
+        f.FontDialog1.Font = New Font("DejaVu Serif", 8)
+        AnswerDialog(True)
+        f.ფონტისშეცვლაToolStripMenuItem.PerformClick()
+        Assert.Equal("DejaVu Serif", f.RichTextBox2.Font.Name)
+        f.FontDialog1.Font = New Font("DejaVu Sans", 9)
+        AnswerDialog(False)
+        f.ფონტისშეცვლაToolStripMenuItem.PerformClick()
+        Assert.Equal("DejaVu Serif", f.RichTextBox2.Font.Name)
     End Sub
 
     <Fact>
