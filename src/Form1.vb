@@ -124,10 +124,12 @@ Public Class Form1
         rich1 = RichTextBox1.Text
         ' The worker must be idle, because RunWorkerAsync throws InvalidOperationException while
         ' it is still running.
+        If BackgroundWorker1.IsBusy Then Exit Sub
         BackgroundWorker1.RunWorkerAsync()
     End Sub
     Public Sub DoIt2()
         rich1 = RichTextBox2.Text
+        If BackgroundWorker2.IsBusy Then Exit Sub
         BackgroundWorker2.RunWorkerAsync()
     End Sub
 

@@ -50,6 +50,7 @@ Public Class Form1Tests
     ' As under Application.Run, the workers report back through the form thread's context.
     Private Shared Sub Convert(ByVal start As Action, ByVal target As RichTextBox, ByVal expected As String)
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        target.Text = ""
         start()
         PumpUntil(Function() target.Text = expected)
     End Sub
@@ -67,6 +68,11 @@ Public Class Form1Tests
         Focus(f.RichTextBox1, "გამარჯობა")
         Convert(Sub() PressEnter(f.RichTextBox1), f.RichTextBox2, "gamarjoba")
         Assert.Equal("გამარჯობა", f.RichTextBox1.Text)
+        ' A second Enter while the worker is still busy is let pass.
+        Convert(Sub()
+                    PressEnter(f.RichTextBox1)
+                    PressEnter(f.RichTextBox1)
+                End Sub, f.RichTextBox2, "gamarjoba")
         f.RichTextBox1.Text = "თეთრი ტბა"
         Convert(AddressOf f.ToolStripButton1.PerformClick, f.RichTextBox2, "TeTri tba")
     End Sub
@@ -75,6 +81,10 @@ Public Class Form1Tests
     Public Sub AcadNusxToGeorgianByEnterAndButton()
         Focus(f.RichTextBox2, "gamarjoba A")
         Convert(Sub() PressEnter(f.RichTextBox2), f.RichTextBox1, "გამარჯობა A")
+        Convert(Sub()
+                    PressEnter(f.RichTextBox2)
+                    f.ToolStripButton1.PerformClick()
+                End Sub, f.RichTextBox1, "გამარჯობა A")
         f.RichTextBox2.Text = "TeTri tba"
         Convert(AddressOf f.ToolStripButton1.PerformClick, f.RichTextBox1, "თეთრი ტბა")
     End Sub
