@@ -118,7 +118,7 @@ Public Class Form1
         Form2.Show()
     End Sub
 
-    Public Sub DoIt1()
+    Public Sub ConvertToAcadNusx()
         ' The text is read here on the UI thread because DoWork runs on a worker thread and must
         ' not touch controls. rich1 is shared by both workers.
         rich1 = RichTextBox1.Text
@@ -127,7 +127,7 @@ Public Class Form1
         If BackgroundWorker1.IsBusy Then Exit Sub
         BackgroundWorker1.RunWorkerAsync()
     End Sub
-    Public Sub DoIt2()
+    Public Sub ConvertToUnicode()
         rich1 = RichTextBox2.Text
         If BackgroundWorker2.IsBusy Then Exit Sub
         BackgroundWorker2.RunWorkerAsync()
@@ -140,9 +140,9 @@ Public Class Form1
         ' Any other state converts pane 2 back to Georgian.
         If RichTextBox1.Focused Then
 
-            DoIt1()
+            ConvertToAcadNusx()
         Else
-            DoIt2()
+            ConvertToUnicode()
         End If
 
 
@@ -199,7 +199,7 @@ Public Class Form1
             ' Suppressing the key press stops Enter from inserting a line break, so Enter converts
             ' instead.
             e.SuppressKeyPress = True
-            DoIt1()
+            ConvertToAcadNusx()
         End If
     End Sub
 
@@ -229,7 +229,7 @@ Public Class Form1
     Private Sub RichTextBox2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox2.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            DoIt2()
+            ConvertToUnicode()
         End If
     End Sub
 
