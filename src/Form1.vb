@@ -11,7 +11,7 @@ Public Class Form1
     ''' </summary>
     Public gst As New System.Collections.Generic.List(Of String)
     Public est As New System.Collections.Generic.List(Of String)
-    Public rich1 As String
+    Public sourceText As String
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.Title
@@ -120,15 +120,15 @@ Public Class Form1
 
     Public Sub ConvertToAcadNusx()
         ' The text is read here on the UI thread because DoWork runs on a worker thread and must
-        ' not touch controls. rich1 is shared by both workers.
-        rich1 = RichTextBox1.Text
+        ' not touch controls. sourceText is shared by both workers.
+        sourceText = RichTextBox1.Text
         ' The worker must be idle, because RunWorkerAsync throws InvalidOperationException while
         ' it is still running.
         If BackgroundWorker1.IsBusy Then Exit Sub
         BackgroundWorker1.RunWorkerAsync()
     End Sub
     Public Sub ConvertToUnicode()
-        rich1 = RichTextBox2.Text
+        sourceText = RichTextBox2.Text
         If BackgroundWorker2.IsBusy Then Exit Sub
         BackgroundWorker2.RunWorkerAsync()
     End Sub
@@ -176,7 +176,7 @@ Public Class Form1
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        e.Result = rich1
+        e.Result = sourceText
         ' 0 To 32 covers the 33 table entries, so the bound must follow the table length. Every
         ' source is Georgian and every target is Latin, so a replaced letter never matches a later
         ' source and the pass order does not matter.
@@ -205,7 +205,7 @@ Public Class Form1
 
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
 
-        e.Result = rich1
+        e.Result = sourceText
         For i As Integer = 0 To 32 Step 1
             ' Every Latin letter listed in est becomes Georgian, including letters in plain Latin
             ' words. Letters outside the table, such as "A", stay as they are.
